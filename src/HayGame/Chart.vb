@@ -76,7 +76,7 @@ Public Class Chart
     Private Sub btnSaveForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveForm.Click
         Dim NamePNGfile As String
 
-        NamePNGfile = My.Application.Info.DirectoryPath & "\Graph " & "0" & ".png"
+        NamePNGfile = My.Application.Info.DirectoryPath & "/Graph " & "0" & ".png"
         Dim fi As New System.IO.FileInfo(NamePNGfile)
         Dim i As Integer
 
@@ -87,11 +87,11 @@ Public Class Chart
             i = 0
             Do While fi.Exists
                 i = i + 1
-                NamePNGfile = My.Application.Info.DirectoryPath & "\Graph " & Convert.ToString(i).Trim & ".png"
+                NamePNGfile = My.Application.Info.DirectoryPath & "/Graph " & Convert.ToString(i).Trim & ".png"
                 fi = New System.IO.FileInfo(NamePNGfile)
             Loop
             'save the image to disk
-            formImage.Save(My.Application.Info.DirectoryPath & "\Graph " & Convert.ToString(i).Trim & ".png", System.Drawing.Imaging.ImageFormat.Png)
+            formImage.Save(My.Application.Info.DirectoryPath & "/Graph " & Convert.ToString(i).Trim & ".png", System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -81,13 +81,13 @@ Public Class HayGame
             ' GetRandomNumber includes its upper bound, so (1, 4) picks one of four image files. A
             ' missing file throws, and UpdateDisplay is then skipped.
             Dim num As Integer = GetRandomNumber(1, 4)
-            PictureBox1.Image = System.Drawing.Image.FromFile(PictPath & "\Hay harvesting " + num.ToString.Trim + ".jpg")
+            PictureBox1.Image = System.Drawing.Image.FromFile(PictPath & "/Hay harvesting " + num.ToString.Trim + ".jpg")
             num = GetRandomNumber(1, 4)
-            PictureBox2.Image = System.Drawing.Image.FromFile(PictPath & "\Hay transporting " + num.ToString.Trim + ".jpg")
+            PictureBox2.Image = System.Drawing.Image.FromFile(PictPath & "/Hay transporting " + num.ToString.Trim + ".jpg")
             num = GetRandomNumber(1, 2)
-            PictureBox3.Image = System.Drawing.Image.FromFile(PictPath & "\Hay storage " + num.ToString.Trim + ".jpg")
+            PictureBox3.Image = System.Drawing.Image.FromFile(PictPath & "/Hay storage " + num.ToString.Trim + ".jpg")
             num = GetRandomNumber(1, 8)
-            PictureBox4.Image = System.Drawing.Image.FromFile(PictPath & "\Hay feeding " + num.ToString.Trim + ".jpg")
+            PictureBox4.Image = System.Drawing.Image.FromFile(PictPath & "/Hay feeding " + num.ToString.Trim + ".jpg")
             UpdateDisplay()
 
         Catch ex As Exception
@@ -104,42 +104,42 @@ Public Class HayGame
 
         Try
             If Code.Animation = True Then
-                PictureBox11.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_11b2.gif")
+                PictureBox11.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_11b2.gif")
                 ' Refresh paints the new image now; without it nothing would show while the thread
                 ' sleeps.
                 PictureBox11.Refresh()
                 System.Threading.Thread.Sleep(time)
-                PictureBox11.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_11b.gif")
+                PictureBox11.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_11b.gif")
                 PictureBox11.Refresh()
 
-                PictureBox7.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_21b2.gif")
+                PictureBox7.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_21b2.gif")
                 PictureBox7.Refresh()
                 System.Threading.Thread.Sleep(time)
-                PictureBox7.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_21b.gif")
+                PictureBox7.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_21b.gif")
                 PictureBox7.Refresh()
 
-                PictureBox9.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_01b2.gif")
+                PictureBox9.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_01b2.gif")
                 PictureBox9.Refresh()
                 System.Threading.Thread.Sleep(time)
-                PictureBox9.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_01b.gif")
+                PictureBox9.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_01b.gif")
                 PictureBox9.Refresh()
 
-                PictureBox10.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_01b2.gif")
+                PictureBox10.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_01b2.gif")
                 PictureBox10.Refresh()
                 System.Threading.Thread.Sleep(time)
-                PictureBox10.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_01b.gif")
+                PictureBox10.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_01b.gif")
                 PictureBox10.Refresh()
 
-                PictureBox8.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_31b2.gif")
+                PictureBox8.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_31b2.gif")
                 PictureBox8.Refresh()
                 System.Threading.Thread.Sleep(time)
-                PictureBox8.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_31b.gif")
+                PictureBox8.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_31b.gif")
                 PictureBox8.Refresh()
 
-                PictureBox6.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_11b2.gif")
+                PictureBox6.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_11b2.gif")
                 PictureBox6.Refresh()
                 System.Threading.Thread.Sleep(time)
-                PictureBox6.Image = System.Drawing.Image.FromFile(PictPath & "\arrw02_11b.gif")
+                PictureBox6.Image = System.Drawing.Image.FromFile(PictPath & "/arrw02_11b.gif")
                 PictureBox6.Refresh()
             End If
 
@@ -260,10 +260,10 @@ Public Class HayGame
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Try
-            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Hay game.pdf") Then
+            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game.pdf") Then
                 Dim Proc As System.Diagnostics.Process
                 ' Process.Start with a document path opens it in the program associated with .pdf.
-                Proc = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hay game.pdf")
+                Proc = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game.pdf")
             End If
 
         Catch ex As Exception
@@ -329,9 +329,9 @@ Public Class HayGame
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Try
-            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Hay game insights.pdf") Then
+            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game insights.pdf") Then
                 Dim Proc As System.Diagnostics.Process
-                Proc = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hay game insights.pdf")
+                Proc = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
             End If
 
         Catch ex As Exception
@@ -344,7 +344,7 @@ Public Class HayGame
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
-        Dim Opt As New Options
+        Dim Opt As New frmOptions
         Opt.ShowDialog()
 
         ' The dialog may leave any value, so the delays are clamped to 0 to 52 here; they take

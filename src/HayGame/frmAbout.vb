@@ -42,8 +42,8 @@ Public Class frmAbout
         Try
             ' When msinfo32.exe is absent from the system directory the click does nothing and
             ' shows no message.
-            If System.IO.File.Exists(Environment.SystemDirectory & "\" & "msinfo32.exe") Then
-                Dim c As New ProcessStartInfo(Environment.SystemDirectory & "\" & "msinfo32.exe")
+            If System.IO.File.Exists(Environment.SystemDirectory & "/" & "msinfo32.exe") Then
+                Dim c As New ProcessStartInfo(Environment.SystemDirectory & "/" & "msinfo32.exe")
                 c.WindowStyle = ProcessWindowStyle.Normal
                 c.Arguments = ""
                 Dim ps As Process = Process.Start(c)

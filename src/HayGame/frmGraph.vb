@@ -165,7 +165,7 @@ Public Class frmGraph
         Me.Refresh()
     End Sub
     Private Sub KryptonButton1_Click(sender As Object, e As EventArgs) Handles KryptonButton1.Click
-        Dim MyDocuments As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\JALNOVIO\Hay Game Files\"
+        Dim MyDocuments As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/JALNOVIO/Hay Game Files/"
 
         ' CreateDirectory also creates any missing parent folders.
         If My.Computer.FileSystem.DirectoryExists(MyDocuments) = False Then

@@ -126,7 +126,7 @@ Public Class frmGraphOld
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim save_folder As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\JALNOVIO\Hay Game Files\"
+        Dim save_folder As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/JALNOVIO/Hay Game Files/"
         If Not My.Computer.FileSystem.DirectoryExists(save_folder) Then
             ' Any missing parent folders are created as well.
             My.Computer.FileSystem.CreateDirectory(save_folder)

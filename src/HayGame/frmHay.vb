@@ -77,28 +77,28 @@ Public Class frmHay
             'Load pictureboxes
             PhotoNumber = GetRandomNumber(1, 6)
             ' A missing photo leaves the current image in place, such as the designer default.
-            If IO.File.Exists(DirectoryPath & "\Hay harvesting " & PhotoNumber.ToString.Trim & ".jpg") Then
-                PictureBox1.Image = Image.FromFile(DirectoryPath & "\Hay harvesting " & PhotoNumber.ToString.Trim & ".jpg")
+            If IO.File.Exists(DirectoryPath & "/Hay harvesting " & PhotoNumber.ToString.Trim & ".jpg") Then
+                PictureBox1.Image = Image.FromFile(DirectoryPath & "/Hay harvesting " & PhotoNumber.ToString.Trim & ".jpg")
             End If
 
             PhotoNumber = GetRandomNumber(1, 8)
-            If IO.File.Exists(DirectoryPath & "\Hay transporting " & PhotoNumber.ToString.Trim & ".jpg") Then
-                PictureBox2.Image = Image.FromFile(DirectoryPath & "\Hay transporting " & PhotoNumber.ToString.Trim & ".jpg")
+            If IO.File.Exists(DirectoryPath & "/Hay transporting " & PhotoNumber.ToString.Trim & ".jpg") Then
+                PictureBox2.Image = Image.FromFile(DirectoryPath & "/Hay transporting " & PhotoNumber.ToString.Trim & ".jpg")
             End If
 
             PhotoNumber = GetRandomNumber(1, 6)
-            If IO.File.Exists(DirectoryPath & "\Hay storage " & PhotoNumber.ToString.Trim & ".jpg") Then
-                PictureBox3.Image = Image.FromFile(DirectoryPath & "\Hay storage " & PhotoNumber.ToString.Trim & ".jpg")
+            If IO.File.Exists(DirectoryPath & "/Hay storage " & PhotoNumber.ToString.Trim & ".jpg") Then
+                PictureBox3.Image = Image.FromFile(DirectoryPath & "/Hay storage " & PhotoNumber.ToString.Trim & ".jpg")
             End If
 
             PhotoNumber = GetRandomNumber(1, 8)
-            If IO.File.Exists(DirectoryPath & "\Hay feeding " & PhotoNumber.ToString.Trim & ".jpg") Then
-                PictureBox4.Image = Image.FromFile(DirectoryPath & "\Hay feeding " & PhotoNumber.ToString.Trim & ".jpg")
+            If IO.File.Exists(DirectoryPath & "/Hay feeding " & PhotoNumber.ToString.Trim & ".jpg") Then
+                PictureBox4.Image = Image.FromFile(DirectoryPath & "/Hay feeding " & PhotoNumber.ToString.Trim & ".jpg")
             End If
 
             PhotoNumber = GetRandomNumber(1, 4)
-            If IO.File.Exists(DirectoryPath & "\Burning money " & PhotoNumber.ToString.Trim & ".png") Then
-                PictureBox12.Image = Image.FromFile(DirectoryPath & "\Burning money " & PhotoNumber.ToString.Trim & ".png")
+            If IO.File.Exists(DirectoryPath & "/Burning money " & PhotoNumber.ToString.Trim & ".png") Then
+                PictureBox12.Image = Image.FromFile(DirectoryPath & "/Burning money " & PhotoNumber.ToString.Trim & ".png")
             End If
 
             UpdateDisplay()
@@ -126,18 +126,18 @@ Public Class frmHay
             If Animation = True Then
 
                 'Animate arrows
-                PictureBox11.Image = Image.FromFile(DirectoryPath & "\arrw02_11b2.gif") : PictureBox11.Refresh() : Threading.Thread.Sleep(Delay)
-                PictureBox11.Image = Image.FromFile(DirectoryPath & "\arrw02_11b.gif") : PictureBox11.Refresh()
-                PictureBox7.Image = Image.FromFile(DirectoryPath & "\arrw02_21b2.gif") : PictureBox7.Refresh() : Threading.Thread.Sleep(Delay)
-                PictureBox7.Image = Image.FromFile(DirectoryPath & "\arrw02_21b.gif") : PictureBox7.Refresh()
-                PictureBox9.Image = Image.FromFile(DirectoryPath & "\arrw02_01b2.gif") : PictureBox9.Refresh() : Threading.Thread.Sleep(Delay)
-                PictureBox9.Image = Image.FromFile(DirectoryPath & "\arrw02_01b.gif") : PictureBox9.Refresh()
-                PictureBox10.Image = Image.FromFile(DirectoryPath & "\arrw02_01b2.gif") : PictureBox10.Refresh() : Threading.Thread.Sleep(Delay)
-                PictureBox10.Image = Image.FromFile(DirectoryPath & "\arrw02_01b.gif") : PictureBox10.Refresh()
-                PictureBox8.Image = Image.FromFile(DirectoryPath & "\arrw02_31b2.gif") : PictureBox8.Refresh() : Threading.Thread.Sleep(Delay)
-                PictureBox8.Image = Image.FromFile(DirectoryPath & "\arrw02_31b.gif") : PictureBox8.Refresh()
-                PictureBox6.Image = Image.FromFile(DirectoryPath & "\arrw02_11b2.gif") : PictureBox6.Refresh() : Threading.Thread.Sleep(Delay)
-                PictureBox6.Image = Image.FromFile(DirectoryPath & "\arrw02_11b.gif") : PictureBox6.Refresh()
+                PictureBox11.Image = Image.FromFile(DirectoryPath & "/arrw02_11b2.gif") : PictureBox11.Refresh() : Threading.Thread.Sleep(Delay)
+                PictureBox11.Image = Image.FromFile(DirectoryPath & "/arrw02_11b.gif") : PictureBox11.Refresh()
+                PictureBox7.Image = Image.FromFile(DirectoryPath & "/arrw02_21b2.gif") : PictureBox7.Refresh() : Threading.Thread.Sleep(Delay)
+                PictureBox7.Image = Image.FromFile(DirectoryPath & "/arrw02_21b.gif") : PictureBox7.Refresh()
+                PictureBox9.Image = Image.FromFile(DirectoryPath & "/arrw02_01b2.gif") : PictureBox9.Refresh() : Threading.Thread.Sleep(Delay)
+                PictureBox9.Image = Image.FromFile(DirectoryPath & "/arrw02_01b.gif") : PictureBox9.Refresh()
+                PictureBox10.Image = Image.FromFile(DirectoryPath & "/arrw02_01b2.gif") : PictureBox10.Refresh() : Threading.Thread.Sleep(Delay)
+                PictureBox10.Image = Image.FromFile(DirectoryPath & "/arrw02_01b.gif") : PictureBox10.Refresh()
+                PictureBox8.Image = Image.FromFile(DirectoryPath & "/arrw02_31b2.gif") : PictureBox8.Refresh() : Threading.Thread.Sleep(Delay)
+                PictureBox8.Image = Image.FromFile(DirectoryPath & "/arrw02_31b.gif") : PictureBox8.Refresh()
+                PictureBox6.Image = Image.FromFile(DirectoryPath & "/arrw02_11b2.gif") : PictureBox6.Refresh() : Threading.Thread.Sleep(Delay)
+                PictureBox6.Image = Image.FromFile(DirectoryPath & "/arrw02_11b.gif") : PictureBox6.Refresh()
 
             End If
 
@@ -359,8 +359,8 @@ Public Class frmHay
 
         Try
 
-            If IO.File.Exists(My.Application.Info.DirectoryPath & "\Hay game instructions.pdf") Then
-                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hay game instructions.pdf")
+            If IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game instructions.pdf") Then
+                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game instructions.pdf")
             Else
                 MessageBox.Show("The file 'Hay Game Instructions.PDF' was not found", "File not found", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -484,8 +484,8 @@ Public Class frmHay
 
         Try
 
-            If IO.File.Exists(My.Application.Info.DirectoryPath & "\Hay game insights.pdf") Then
-                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hay game insights.pdf")
+            If IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game insights.pdf") Then
+                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
             Else
                 MessageBox.Show("The file 'Hay Game Insights.PDF' was not found", "File not found", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If

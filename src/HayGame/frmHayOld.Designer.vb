@@ -359,7 +359,7 @@ Partial Class frmHayOld
         'CurrentBalancePict
         '
         Me.CurrentBalancePict.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.CurrentBalancePict.Image = My.Resources.Resources.Money_burning_1
+        Me.CurrentBalancePict.Image = My.Resources.Resources.burning_money_1b
         Me.CurrentBalancePict.Location = New System.Drawing.Point(648, 336)
         Me.CurrentBalancePict.Name = "CurrentBalancePict"
         Me.CurrentBalancePict.Size = New System.Drawing.Size(216, 136)

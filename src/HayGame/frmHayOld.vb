@@ -117,16 +117,16 @@ Public Class frmHayOld
             'Choose random pictures and display them
 
             RandomNumber = GetRandomNumber(1, 4)
-            PictureBox1.Image = Image.FromFile(Path & "\Hay harvesting " & RandomNumber.ToString.Trim & ".jpg")
+            PictureBox1.Image = Image.FromFile(Path & "/Hay harvesting " & RandomNumber.ToString.Trim & ".jpg")
 
             RandomNumber = GetRandomNumber(1, 4)
-            PictureBox2.Image = Image.FromFile(Path & "\Hay transporting " & RandomNumber.ToString.Trim & ".jpg")
+            PictureBox2.Image = Image.FromFile(Path & "/Hay transporting " & RandomNumber.ToString.Trim & ".jpg")
 
             RandomNumber = GetRandomNumber(1, 2)
-            PictureBox3.Image = Image.FromFile(Path & "\Hay storage " & RandomNumber.ToString.Trim & ".jpg")
+            PictureBox3.Image = Image.FromFile(Path & "/Hay storage " & RandomNumber.ToString.Trim & ".jpg")
 
             RandomNumber = GetRandomNumber(1, 8)
-            PictureBox4.Image = Image.FromFile(Path & "\Hay feeding " & RandomNumber.ToString.Trim & ".jpg")
+            PictureBox4.Image = Image.FromFile(Path & "/Hay feeding " & RandomNumber.ToString.Trim & ".jpg")
 
             'Update the information displayed on the screen
 
@@ -149,40 +149,40 @@ Public Class frmHayOld
         Try
             If Animation Then
                 'PictureBoxes will change between 2 pictures to show animation effect
-                PictureBox11.Image = Image.FromFile(Path & "\arrw02_11b2.gif")
+                PictureBox11.Image = Image.FromFile(Path & "/arrw02_11b2.gif")
                 PictureBox11.Refresh()
                 Threading.Thread.Sleep(sleepTime)
-                PictureBox11.Image = Image.FromFile(Path & "\arrw02_11b.gif")
+                PictureBox11.Image = Image.FromFile(Path & "/arrw02_11b.gif")
                 PictureBox11.Refresh()
 
-                PictureBox7.Image = Image.FromFile(Path & "\arrw02_21b2.gif")
+                PictureBox7.Image = Image.FromFile(Path & "/arrw02_21b2.gif")
                 PictureBox7.Refresh()
                 Threading.Thread.Sleep(sleepTime)
-                PictureBox7.Image = Image.FromFile(Path & "\arrw02_21b.gif")
+                PictureBox7.Image = Image.FromFile(Path & "/arrw02_21b.gif")
                 PictureBox7.Refresh()
 
-                PictureBox9.Image = Image.FromFile(Path & "\arrw02_01b2.gif")
+                PictureBox9.Image = Image.FromFile(Path & "/arrw02_01b2.gif")
                 PictureBox9.Refresh()
                 Threading.Thread.Sleep(sleepTime)
-                PictureBox9.Image = Image.FromFile(Path & "\arrw02_01b.gif")
+                PictureBox9.Image = Image.FromFile(Path & "/arrw02_01b.gif")
                 PictureBox9.Refresh()
 
-                PictureBox10.Image = Image.FromFile(Path & "\arrw02_01b2.gif")
+                PictureBox10.Image = Image.FromFile(Path & "/arrw02_01b2.gif")
                 PictureBox10.Refresh()
                 Threading.Thread.Sleep(sleepTime)
-                PictureBox10.Image = Image.FromFile(Path & "\arrw02_01b.gif")
+                PictureBox10.Image = Image.FromFile(Path & "/arrw02_01b.gif")
                 PictureBox10.Refresh()
 
-                PictureBox8.Image = Image.FromFile(Path & "\arrw02_31b2.gif")
+                PictureBox8.Image = Image.FromFile(Path & "/arrw02_31b2.gif")
                 PictureBox8.Refresh()
                 Threading.Thread.Sleep(sleepTime)
-                PictureBox8.Image = Image.FromFile(Path & "\arrw02_31b.gif")
+                PictureBox8.Image = Image.FromFile(Path & "/arrw02_31b.gif")
                 PictureBox8.Refresh()
 
-                PictureBox6.Image = Image.FromFile(Path & "\arrw02_11b2.gif")
+                PictureBox6.Image = Image.FromFile(Path & "/arrw02_11b2.gif")
                 PictureBox6.Refresh()
                 Threading.Thread.Sleep(sleepTime)
-                PictureBox6.Image = Image.FromFile(Path & "\arrw02_11b.gif")
+                PictureBox6.Image = Image.FromFile(Path & "/arrw02_11b.gif")
                 PictureBox6.Refresh()
             End If
 
@@ -321,8 +321,8 @@ Public Class frmHayOld
         'Show the PDF about how to play
 
         Try
-            If File.Exists(My.Application.Info.DirectoryPath & "\Hay game.pdf") Then
-                Dim FileToOpen As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hay game.pdf")
+            If File.Exists(My.Application.Info.DirectoryPath & "/Hay game.pdf") Then
+                Dim FileToOpen As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game.pdf")
             End If
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -409,8 +409,8 @@ Public Class frmHayOld
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         'Show the insights PDF about how to play
         Try
-            If File.Exists(My.Application.Info.DirectoryPath & "\Hay game insights.pdf") Then
-                Dim FileToOpen As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Hay game insights.pdf")
+            If File.Exists(My.Application.Info.DirectoryPath & "/Hay game insights.pdf") Then
+                Dim FileToOpen As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
             End If
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -426,7 +426,7 @@ Public Class frmHayOld
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         'Delay harvest / Transport Week
-        Dim objOptionsForm As frmOptionsOld = New frmOptionsOld
+        Dim objOptionsForm As frmOptions = New frmOptions
 
         objOptionsForm.ShowDialog()
 

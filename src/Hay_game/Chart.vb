@@ -126,7 +126,7 @@ Public Class Chart
 
     Private Sub btnSaveForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles btnSaveForm.Click
-        Dim GraphFile As String = Application.StartupPath & "\Graph 0.jpeg"
+        Dim GraphFile As String = Application.StartupPath & "/Graph 0.jpeg"
         Dim FInfoG As New System.IO.FileInfo(GraphFile)
 
         Try
@@ -135,10 +135,10 @@ Public Class Chart
             ' Picks the first unused name: "Graph 0.jpeg", then "Graph 1.jpeg", and so on.
             While FInfoG.Exists
                 i += CLng(1)
-                GraphFile = Application.StartupPath & "\Graph " & Convert.ToString(i).Trim & ".jpeg"
+                GraphFile = Application.StartupPath & "/Graph " & Convert.ToString(i).Trim & ".jpeg"
                 FInfoG = New System.IO.FileInfo(GraphFile)
             End While
-            formImage.Save(Application.StartupPath & "\Graph " & Convert.ToString(i).Trim & ".jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            formImage.Save(Application.StartupPath & "/Graph " & Convert.ToString(i).Trim & ".jpeg", System.Drawing.Imaging.ImageFormat.Jpeg)
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString(), _
                 "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

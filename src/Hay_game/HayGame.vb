@@ -64,13 +64,13 @@ Public Class HayGame
         Label4.ForeColor = Color.Black : TextBox1.Text = "4"
         Try
             i = GetRandomNumber(1, 4)
-            PictureBox1.Image = System.Drawing.Image.FromFile(strPicPath & "\Hay harvesting " & i.ToString.Trim & ".jpg")
+            PictureBox1.Image = System.Drawing.Image.FromFile(strPicPath & "/Hay harvesting " & i.ToString.Trim & ".jpg")
             j = GetRandomNumber(1, 4)
-            PictureBox2.Image = System.Drawing.Image.FromFile(strPicPath & "\Hay transporting " & j.ToString.Trim & ".jpg")
+            PictureBox2.Image = System.Drawing.Image.FromFile(strPicPath & "/Hay transporting " & j.ToString.Trim & ".jpg")
             i = GetRandomNumber(1, 2)
-            PictureBox3.Image = System.Drawing.Image.FromFile(strPicPath & "\Hay storage " & i.ToString.Trim & ".jpg")
+            PictureBox3.Image = System.Drawing.Image.FromFile(strPicPath & "/Hay storage " & i.ToString.Trim & ".jpg")
             i = GetRandomNumber(1, 8)
-            PictureBox4.Image = System.Drawing.Image.FromFile(strPicPath & "\Hay feeding " & i.ToString.Trim & ".jpg")
+            PictureBox4.Image = System.Drawing.Image.FromFile(strPicPath & "/Hay feeding " & i.ToString.Trim & ".jpg")
 
             UpdateDisplay()
         Catch ex As Exception
@@ -83,31 +83,31 @@ Public Class HayGame
         Dim i As Long = 0
         Try
             If Animation Then
-                PictureBox11.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_11b2.gif") : PictureBox11.Refresh()
+                PictureBox11.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_11b2.gif") : PictureBox11.Refresh()
                 ' Busy-wait pause between arrow frames. The Refresh calls repaint at once because
                 ' this loop blocks normal painting.
                 Do Until i >= 5000000 : i += 1 : Loop
-                PictureBox11.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_11b.gif") : PictureBox11.Refresh()
+                PictureBox11.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_11b.gif") : PictureBox11.Refresh()
                 i = 0
-                PictureBox7.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_21b2.gif") : PictureBox7.Refresh()
+                PictureBox7.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_21b2.gif") : PictureBox7.Refresh()
                 Do Until i >= 5000000 : i += 1 : Loop
-                PictureBox7.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_21b.gif") : PictureBox7.Refresh()
+                PictureBox7.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_21b.gif") : PictureBox7.Refresh()
                 i = 0
-                PictureBox9.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_01b2.gif") : PictureBox9.Refresh()
+                PictureBox9.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_01b2.gif") : PictureBox9.Refresh()
                 Do Until i >= 5000000 : i += 1 : Loop
-                PictureBox9.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_01b.gif") : PictureBox9.Refresh()
+                PictureBox9.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_01b.gif") : PictureBox9.Refresh()
                 i = 0
-                PictureBox10.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_01b2.gif") : PictureBox10.Refresh()
+                PictureBox10.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_01b2.gif") : PictureBox10.Refresh()
                 Do Until i >= 5000000 : i += 1 : Loop
-                PictureBox10.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_01b.gif") : PictureBox10.Refresh()
+                PictureBox10.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_01b.gif") : PictureBox10.Refresh()
                 i = 0
-                PictureBox8.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_31b2.gif") : PictureBox8.Refresh()
+                PictureBox8.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_31b2.gif") : PictureBox8.Refresh()
                 Do Until i >= 5000000 : i += 1 : Loop
-                PictureBox8.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_31b.gif") : PictureBox8.Refresh()
+                PictureBox8.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_31b.gif") : PictureBox8.Refresh()
                 i = 0
-                PictureBox6.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_11b2.gif") : PictureBox6.Refresh()
+                PictureBox6.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_11b2.gif") : PictureBox6.Refresh()
                 Do Until i >= 5000000 : i += 1 : Loop
-                PictureBox6.Image = System.Drawing.Image.FromFile(strPicPath & "\arrw02_11b.gif") : PictureBox6.Refresh()
+                PictureBox6.Image = System.Drawing.Image.FromFile(strPicPath & "/arrw02_11b.gif") : PictureBox6.Refresh()
                 i = 0
             End If
 
@@ -196,7 +196,7 @@ Public Class HayGame
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Try
-            Dim BrowsePDF As System.Diagnostics.Process = System.Diagnostics.Process.Start(Application.StartupPath & "\Hay game.pdf")
+            Dim BrowsePDF As System.Diagnostics.Process = System.Diagnostics.Process.Start(Application.StartupPath & "/Hay game.pdf")
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -249,7 +249,7 @@ Public Class HayGame
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Try
-            Dim BrowsePDF As System.Diagnostics.Process = System.Diagnostics.Process.Start(Application.StartupPath & "\Hay game insights.pdf")
+            Dim BrowsePDF As System.Diagnostics.Process = System.Diagnostics.Process.Start(Application.StartupPath & "/Hay game insights.pdf")
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -260,7 +260,7 @@ Public Class HayGame
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
-        Dim f As New Options : f.ShowDialog()
+        Dim f As New frmOptions : f.ShowDialog()
         ' Delays are clamped to 0 to 52 after the dialog closes. A delay of 0 moves an order
         ' through that stage in the same week.
         If WeekDelayHarvest < 0 Then WeekDelayHarvest = 0
