@@ -26,6 +26,19 @@ Friend Module Game
         hay.KryptonButton1.PerformClick()
     End Sub
 
+    ''' <summary>Orders 4 tons every week of the year and answers its closing messages.</summary>
+    Friend Function PlayYear(ByVal hay As HayGame.frmHay) As DialogWatcher
+        Using watcher As New DialogWatcher
+            For week As Integer = 1 To 52
+                Order(hay, "4")
+            Next
+            Return watcher
+        End Using
+    End Function
+
+    ''' <summary>The results window's folder for its pictures, as the code names it.</summary>
+    Friend ReadOnly GraphFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "JALNOVIO", "Hay Game Files")
+
 End Module
 
 ''' <summary>

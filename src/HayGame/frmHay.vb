@@ -412,7 +412,7 @@ Public Class frmHay
                         .PointData.Length = 52
                         For i = 3 To 55
                             .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Storage(i - 3)
+                            .Y(i - 3) = Storage(i)
                         Next
                     End With
                 End With
@@ -426,7 +426,7 @@ Public Class frmHay
                         .PointData.Length = 52
                         For i = 3 To 55
                             .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Order(i - 3)
+                            .Y(i - 3) = Order(i)
                         Next
                     End With
                 End With
@@ -440,7 +440,7 @@ Public Class frmHay
                         .PointData.Length = 52
                         For i = 3 To 55
                             .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Balance(i - 3)
+                            .Y(i - 3) = Balance(i)
                         Next
                     End With
                 End With
@@ -454,7 +454,7 @@ Public Class frmHay
                         .PointData.Length = 52
                         For i = 3 To 55
                             .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Demand(i - 3)
+                            .Y(i - 3) = Demand(i)
                         Next
                     End With
                 End With
