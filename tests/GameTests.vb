@@ -134,4 +134,10 @@ Public Class GameTests
         Assert.Equal(52, HayGame.Code.WeekDelayHarvest)
     End Sub
 
+    <Fact>
+    Public Sub ExitClosesTheWindow()
+        Hay.ExitToolStripMenuItem.PerformClick()
+        Assert.True(Hay.IsDisposed)
+    End Sub
+
 End Class

@@ -9,15 +9,58 @@ Friend Module Game
     ''' <summary>A port on this machine where nothing listens, so the update check fails at once.</summary>
     Friend Const ClosedUpdateUrl As String = "http://127.0.0.1:1/"
 
-    Friend Function Start() As HayGame.frmHay
+    ''' <summary>The program's folder, where it keeps its documents.</summary>
+    Friend ReadOnly ProgramFolder As String = IO.Path.GetDirectoryName(GetType(HayGame.frmHay).Assembly.Location)
+
+    ''' <summary>The results window's folder for its pictures, as the code names it.</summary>
+    Friend ReadOnly GraphFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "JALNOVIO", "Hay Game Files")
+
+    ''' <summary>
+    ''' The file where the stand-in xdg-open that the tests put first on PATH notes what it is asked
+    ''' to open, so that no test starts a desktop program.
+    ''' </summary>
+    Private ReadOnly OpenedList As String = MakeOpener()
+
+    Private Function MakeOpener() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "hay-tests-" & Process.GetCurrentProcess().Id)
+        Dim script As String = IO.Path.Combine(folder, "xdg-open")
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & folder & "/opened""" & vbLf)
+        Process.Start("chmod", "+x """ & script & """").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", folder & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Return IO.Path.Combine(folder, "opened")
+    End Function
+
+    ''' <summary>What the desktop's opener was last asked to open, waiting up to 5 s for it.</summary>
+    Friend Function Opened() As String
+        For attempt As Integer = 1 To 50
+            If IO.File.Exists(OpenedList) AndAlso IO.File.ReadAllText(OpenedList).EndsWith(vbLf) Then
+                Dim targets As String() = IO.File.ReadAllLines(OpenedList)
+                IO.File.Delete(OpenedList)
+                Return targets.Last()
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Shows the main window with the default settings and the update check pointed at updateUrl.
+    ''' The messages of its start go to startMessages; without that list, the start must show none.
+    ''' </summary>
+    Friend Function Start(Optional ByVal updateUrl As String = ClosedUpdateUrl, Optional ByVal startMessages As List(Of String) = Nothing) As HayGame.frmHay
         HayGame.Code.WeekDelayHarvest = 2
         HayGame.Code.WeekDelayTransport = 2
         HayGame.Code.RandomDemand = False
         HayGame.Code.Animation = False
-        If Environment.GetEnvironmentVariable("WEBUPDATE_URL") Is Nothing Then Environment.SetEnvironmentVariable("WEBUPDATE_URL", ClosedUpdateUrl)
+        IO.File.Delete(OpenedList)
+        Environment.SetEnvironmentVariable("WEBUPDATE_URL", updateUrl)
         Dim hay As New HayGame.frmHay
-        hay.Show()
-        Application.DoEvents()
+        Using watcher As New DialogWatcher
+            hay.Show()
+            Application.DoEvents()
+            If startMessages Is Nothing Then Assert.Empty(watcher.Messages) Else startMessages.AddRange(watcher.Messages)
+        End Using
         Return hay
     End Function
 
@@ -36,13 +79,10 @@ Friend Module Game
         End Using
     End Function
 
-    ''' <summary>The results window's folder for its pictures, as the code names it.</summary>
-    Friend ReadOnly GraphFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "JALNOVIO", "Hay Game Files")
-
 End Module
 
 ''' <summary>
-''' Answers each modal dialog that opens while it lives (message boxes with OK unless told
+''' Answers each modal dialog that opens while it lives, once (message boxes with OK unless told
 ''' otherwise), and keeps their captions and messages.
 ''' </summary>
 Friend Class DialogWatcher
@@ -50,6 +90,7 @@ Friend Class DialogWatcher
 
     Private WithEvents Ticker As New Timer With {.Interval = 50}
     Private ReadOnly Answer As Action(Of Form)
+    Private ReadOnly Answered As New HashSet(Of Form)
     Public ReadOnly Captions As New List(Of String)
     Public ReadOnly Messages As New List(Of String)
 
@@ -60,7 +101,7 @@ Friend Class DialogWatcher
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
         Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-        If dialog Is Nothing Then Return
+        If dialog Is Nothing OrElse Not Answered.Add(dialog) Then Return
         Captions.Add(dialog.Text)
         ' Mono's message box keeps its message in this field.
         Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)

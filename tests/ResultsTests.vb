@@ -33,9 +33,11 @@ Public Class ResultsTests
     Public Sub YearEndShowsTheResultsAndSavesTheirPicture()
         Dim expectedFile As String = NextGraphFile()
         Dim messages As List(Of String) = Game.PlayYear(Hay).Messages
+        Assert.Equal(2, messages.Count)
         Assert.Equal("You have reached the end of the year. Congratulations!", messages(0))
         Assert.Contains(expectedFile, messages(1))
         Assert.True(File.Exists(expectedFile))
+        Assert.Equal(GraphFolder & "/", Game.Opened())
         Assert.False(Hay.KryptonButton1.Enabled)
         Assert.True(Hay.ResultsToolStripMenuItem.Enabled AndAlso Hay.InsightsToolStripMenuItem.Enabled)
 
@@ -49,6 +51,9 @@ Public Class ResultsTests
         Assert.All(Series(graph.C1Chart2), Sub(point) Assert.Equal(4, point.Y))
         Assert.Equal(New PointF(52, 4170), Series(graph.C1Chart3).Last())
         Assert.Equal({4.0F, 4, 8, 8}, Series(graph.C1Chart4).Skip(3).Take(4).Select(Function(point) point.Y))
+
+        Hay.InsightsToolStripMenuItem.PerformClick()
+        Assert.Equal(ProgramFolder & "/Hay game insights.pdf", Game.Opened())
 
         Hay.NewGameToolStripMenuItem.PerformClick()
         Assert.Equal("Week: 0 of 52", Hay.Label1.Text)

@@ -31,7 +31,7 @@ Public Class frmAbout
 
         Try
             ' A failure to open the site is shown in a message box rather than thrown.
-            Process.Start("https://www.vendor.example/hay.html")
+            Desktop.Open("https://www.vendor.example/hay.html")
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show("The following error(s) occurred:" & System.Environment.NewLine & System.Environment.NewLine & ex.Message, "Hay Game", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try

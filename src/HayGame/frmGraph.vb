@@ -218,7 +218,7 @@ Public Class frmGraph
             bm.Save(file, System.Drawing.Imaging.ImageFormat.Png)
 
             MessageBox.Show("File was saved!" & System.Environment.NewLine & System.Environment.NewLine & "* " & file, "Hay Game", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Process.Start(MyDocuments)
+            Desktop.Open(MyDocuments)
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString(), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally

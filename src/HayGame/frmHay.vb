@@ -360,7 +360,7 @@ Public Class frmHay
         Try
 
             If IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game instructions.pdf") Then
-                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game instructions.pdf")
+                Desktop.Open(My.Application.Info.DirectoryPath & "/Hay game instructions.pdf")
             Else
                 MessageBox.Show("The file 'Hay Game Instructions.PDF' was not found", "File not found", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -485,7 +485,7 @@ Public Class frmHay
         Try
 
             If IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game insights.pdf") Then
-                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
+                Desktop.Open(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
             Else
                 MessageBox.Show("The file 'Hay Game Insights.PDF' was not found", "File not found", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
