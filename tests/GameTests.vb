@@ -68,6 +68,14 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub TransportLongerThanThePlayedWeeksBringsNothingAndKeepsTheStock()
+        HayGame.Code.WeekDelayTransport = 10
+        Game.Order(Hay, "4")
+        Assert.Equal("Storage: 8 tons", Hay.Label4.Text)
+        Assert.Equal("Current cost: $4", Hay.CurrentBalanceText.Text)
+    End Sub
+
+    <Fact>
     Public Sub RandomDemandFromWeekFiveIsOneToTen()
         HayGame.Code.RandomDemand = True
         Dim demands As New Collections.Generic.List(Of Integer)

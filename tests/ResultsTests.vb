@@ -43,14 +43,14 @@ Public Class ResultsTests
 
         Dim graph As HayGame.frmGraph = Application.OpenForms.OfType(Of HayGame.frmGraph)().Single()
         Assert.Equal("Total Cost is $4170", graph.KryptonLabel1.Text)
-        ' Weeks 0 to 52: storage falls by 4 a week from week 5, orders stay 4, the cost adds up to
-        ' the total and demand rises to 8 in week 5.
+        ' The 52 played weeks: storage falls by 4 a week from week 5, orders stay 4, the cost adds
+        ' up to the total and demand rises to 8 in week 5.
+        Assert.All({graph.C1Chart1, graph.C1Chart2, graph.C1Chart3, graph.C1Chart4}, Sub(chart) Assert.Equal(52, Series(chart).Length))
         Dim storage As PointF() = Series(graph.C1Chart1)
-        Assert.Equal(53, storage.Length)
-        Assert.Equal({New PointF(0, 12), New PointF(4, 12), New PointF(5, 8), New PointF(52, -180)}, {storage(0), storage(4), storage(5), storage(52)})
+        Assert.Equal({New PointF(1, 12), New PointF(4, 12), New PointF(5, 8), New PointF(52, -180)}, {storage(0), storage(3), storage(4), storage(51)})
         Assert.All(Series(graph.C1Chart2), Sub(point) Assert.Equal(4, point.Y))
-        Assert.Equal(New PointF(52, 4170), Series(graph.C1Chart3).Last())
-        Assert.Equal({4.0F, 4, 8, 8}, Series(graph.C1Chart4).Skip(3).Take(4).Select(Function(point) point.Y))
+        Assert.Equal({New PointF(1, 6), New PointF(52, 4170)}, {Series(graph.C1Chart3).First(), Series(graph.C1Chart3).Last()})
+        Assert.Equal({4.0F, 8}, Series(graph.C1Chart4).Skip(3).Take(2).Select(Function(point) point.Y))
 
         Hay.InsightsToolStripMenuItem.PerformClick()
         Assert.Equal(ProgramFolder & "/Hay game insights.pdf", Game.Opened())

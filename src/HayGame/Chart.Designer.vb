@@ -117,7 +117,7 @@ Partial Class Chart
         Me.Chart4.AxisY.Grid.Style = System.Drawing.Drawing2D.DashStyle.Dash
         Me.Chart4.AxisY.Gridlines = True
         Me.Chart4.AxisY.LabelsFormat.Decimals = 0
-        Me.Chart4.AxisY.LabelsFormat.Format = SoftwareFX.ChartFX.Lite.AxisFormat.Currency
+        Me.Chart4.AxisY.LabelsFormat.Format = SoftwareFX.ChartFX.Lite.AxisFormat.Number
         Me.Chart4.AxisY.Title.Text = "Demand of bales (tons) per week"
         Me.Chart4.BorderObject = New SoftwareFX.ChartFX.Lite.DefaultBorder(SoftwareFX.ChartFX.Lite.BorderType.Raised, System.Drawing.SystemColors.ControlDarkDark)
         Me.Chart4.Chart3D = True

@@ -170,6 +170,7 @@ Public Class Chart
                 Dim gWin As Graphics
                 gWin = .CreateGraphics()
 
+                If formImage IsNot Nothing Then formImage.Dispose()
                 If fullWindow Then
                     formImage = New System.Drawing.Bitmap(.Width, .Height, gWin)
                 Else

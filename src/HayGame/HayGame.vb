@@ -215,11 +215,11 @@ Public Class HayGame
             Else : Transport(Week) = 0
             End If
 
-            ' Delays may be up to 52, so the lookback can go below index 0; those weeks get zero
-            ' instead of reading out of range.
+            ' Delays may be up to 52, so the lookback can go below index 0; in those weeks nothing
+            ' arrives, instead of reading out of range.
             If Week - Code.WeekDelayTransport >= 0 Then
                 Storage(Week) = Storage(Week - 1) + Transport(Week - Code.WeekDelayTransport) - Demand(Week)
-            Else : Storage(Week) = 0
+            Else : Storage(Week) = Storage(Week - 1) - Demand(Week)
             End If
 
             ' Surplus costs 0.5 per ton and shortage 1 per ton. Storage 10 adds 5.0 and storage -3
@@ -287,32 +287,32 @@ Public Class HayGame
         Try
             With Frm.Chart1
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For WeekN = 3 To 55
-                    .Value(0, WeekN - 3) = Storage(WeekN - 3)
+                For WeekN = 4 To 55
+                    .Value(0, WeekN - 4) = Storage(WeekN)
                 Next WeekN
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
             End With
 
             With Frm.Chart2
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For WeekN = 3 To 55
-                    .Value(0, WeekN - 3) = Order(WeekN - 3)
+                For WeekN = 4 To 55
+                    .Value(0, WeekN - 4) = Order(WeekN)
                 Next WeekN
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
             End With
 
             With Frm.Chart3
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For WeekN = 3 To 55
-                    .Value(0, WeekN - 3) = Balance(WeekN - 3)
+                For WeekN = 4 To 55
+                    .Value(0, WeekN - 4) = Balance(WeekN)
                 Next WeekN
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
             End With
 
             With Frm.Chart4
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For WeekN = 3 To 55
-                    .Value(0, WeekN - 3) = Demand(WeekN - 3)
+                For WeekN = 4 To 55
+                    .Value(0, WeekN - 4) = Demand(WeekN)
                 Next WeekN
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
             End With

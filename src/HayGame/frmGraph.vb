@@ -12,6 +12,7 @@ Public Class frmGraph
             ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, _
             ByVal nYSrc As Integer, ByVal dwRop As Integer) As Boolean
     Private Declare Auto Function GetWindowDC Lib "user32" (ByVal hwnd As IntPtr) As IntPtr
+    Private Declare Auto Function ReleaseDC Lib "user32" (ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As Integer
     Private Const SRCCOPY As Integer = &HCC0020
     Private m_PrintBitmap As Bitmap
     ' Return an image of the form.
@@ -49,7 +50,9 @@ Public Class frmGraph
         ' SRCCOPY copies the source pixels unchanged.
         BitBlt(bm_dc, 0, 0, wid, hgt, frm_dc, 0, 0, SRCCOPY)
         bm_gr.ReleaseHdc(bm_dc)
-        If Not with_decoration Then frm_gr.ReleaseHdc(frm_dc)
+        If Not with_decoration Then frm_gr.ReleaseHdc(frm_dc) Else ReleaseDC(frm.Handle, frm_dc)
+        bm_gr.Dispose()
+        frm_gr.Dispose()
 
         Return bm
     End Function
@@ -103,24 +106,26 @@ Public Class frmGraph
         ' Refresh to show the changes.
         Me.Refresh()
 
-        ' Get an image of the form.
-        m_PrintBitmap = GetFormImage(frm, _
-            without_buttons, with_decoration)
+        Try
+            ' Get an image of the form.
+            m_PrintBitmap = GetFormImage(frm, _
+                without_buttons, with_decoration)
 
-        ' Print the bitmap.
-        m_PrintDocument = New System.Drawing.Printing.PrintDocument()
-        m_PrintDocument.Print()
+            ' Print the bitmap.
+            m_PrintDocument = New System.Drawing.Printing.PrintDocument()
+            m_PrintDocument.Print()
+        Finally
+            ' Make the date invisible. 
+            KryptonLabel2.Visible = False
 
-        ' Make the date invisible. 
-        KryptonLabel2.Visible = False
+            ' Make the buttons visible again. 
+            KryptonButton1.Visible = True
+            KryptonButton2.Visible = True
+            KryptonButton3.Visible = True
 
-        ' Make the buttons visible again. 
-        KryptonButton1.Visible = True
-        KryptonButton2.Visible = True
-        KryptonButton3.Visible = True
-
-        ' Refresh to show the changes.
-        Me.Refresh()
+            ' Refresh to show the changes.
+            Me.Refresh()
+        End Try
     End Sub
     Sub SaveFormImage(ByVal frm As Form,
         ByVal file_name As String,
@@ -143,26 +148,28 @@ Public Class frmGraph
         ' Refresh to show the changes.
         Me.Refresh()
 
-        ' Get an image of the form.
-        m_PrintBitmap = GetFormImage(frm, _
-            without_buttons, with_decoration)
+        Try
+            ' Get an image of the form.
+            m_PrintBitmap = GetFormImage(frm, _
+                without_buttons, with_decoration)
 
-        ' Save the result.
-        If image_format Is Nothing Then image_format =
-            System.Drawing.Imaging.ImageFormat.Bmp
-        ' Bmp is used when no format is given.
-        m_PrintBitmap.Save(file_name, image_format)
+            ' Save the result.
+            If image_format Is Nothing Then image_format =
+                System.Drawing.Imaging.ImageFormat.Bmp
+            ' Bmp is used when no format is given.
+            m_PrintBitmap.Save(file_name, image_format)
+        Finally
+            ' Make the date invisible. 
+            KryptonLabel2.Visible = False
 
-        ' Make the date invisible. 
-        KryptonLabel2.Visible = False
+            ' Make the buttons visible again. 
+            KryptonButton1.Visible = True
+            KryptonButton2.Visible = True
+            KryptonButton3.Visible = True
 
-        ' Make the buttons visible again. 
-        KryptonButton1.Visible = True
-        KryptonButton2.Visible = True
-        KryptonButton3.Visible = True
-
-        ' Refresh to show the changes.
-        Me.Refresh()
+            ' Refresh to show the changes.
+            Me.Refresh()
+        End Try
     End Sub
     Private Sub KryptonButton1_Click(sender As Object, e As EventArgs) Handles KryptonButton1.Click
         Dim MyDocuments As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/JALNOVIO/Hay Game Files/"
@@ -216,6 +223,7 @@ Public Class frmGraph
 
             ' Save the picture.
             bm.Save(file, System.Drawing.Imaging.ImageFormat.Png)
+            bm.Dispose()
 
             MessageBox.Show("File was saved!" & System.Environment.NewLine & System.Environment.NewLine & "* " & file, "Hay Game", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Desktop.Open(MyDocuments)
@@ -253,6 +261,7 @@ Public Class frmGraph
             Me.Refresh()
 
             ' Print the picture.
+            If m_PrintBitmap IsNot Nothing Then m_PrintBitmap.Dispose()
             m_PrintBitmap = GetFormImage(Me, False, False)
 
             ' Make the date invisible. 

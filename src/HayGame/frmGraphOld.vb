@@ -23,6 +23,10 @@ Public Class frmGraphOld
     Private Shared Function GetWindowDC(ByVal hwnd As IntPtr) As IntPtr
     End Function
 
+    <DllImport("user32", CharSet:=CharSet.Auto, SetLastError:=True)> _
+    Private Shared Function ReleaseDC(ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As Integer
+    End Function
+
     ' Use BitBlt to create a bitmap image for a form.
     ' If with_decoration is true, use GetWindowDC to capture the
     ' entire screen region including the window decorations.
@@ -67,7 +71,9 @@ Public Class frmGraphOld
         ' appears in the image.
         BitBlt(dest_dc, 0, 0, wid, hgt, win_hdc, 0, 0, SRCCOPY)
         win_gr.ReleaseHdc(dest_dc)
-        If Not with_decoration Then frm_gr.ReleaseHdc(win_hdc)
+        If Not with_decoration Then frm_gr.ReleaseHdc(win_hdc) Else ReleaseDC(frm.Handle, win_hdc)
+        win_gr.Dispose()
+        frm_gr.Dispose()
 
         Return bm_dest
     End Function
@@ -143,6 +149,7 @@ Public Class frmGraphOld
                 newFileName = save_folder & "Graph " & Convert.ToString(iFileNumber).Trim & ".png"
             End While
             bm.Save(newFileName, Imaging.ImageFormat.Png)
+            bm.Dispose()
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString(), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -151,6 +158,7 @@ Public Class frmGraphOld
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
             ' Get the image.
+            If m_PrintBitmap IsNot Nothing Then m_PrintBitmap.Dispose()
             m_PrintBitmap = GetFormImage(Me, False)
             ' Create a PrintDocument to print the bitmap.
             m_PrintDocument = New PrintDocument()

@@ -281,8 +281,8 @@ Public Class frmHay
                 Transport(Week) = 0
             End If
 
-            ' Same guard for storage: when the lookback falls before week 0, stock for the week is
-            ' set to zero rather than carried over.
+            ' Same guard for storage: when the lookback falls before week 0, nothing arrives and
+            ' the stock carries over less this week's demand.
             If Week - WeekDelayTransport >= 0 Then
                 ' Stock is last week's stock plus what transport delivered WeekDelayTransport
                 ' weeks ago, less this week's demand. An order placed in week w reaches storage in
@@ -290,7 +290,7 @@ Public Class frmHay
                 ' at week 4 lands at week 8.
                 Storage(Week) = Storage(Week - 1) + Transport(Week - WeekDelayTransport) - Demand(Week)
             Else
-                Storage(Week) = 0
+                Storage(Week) = Storage(Week - 1) - Demand(Week)
             End If
 
             'Update balance
@@ -410,9 +410,9 @@ Public Class frmHay
                     .Clear()
                     With .AddNewSeries
                         .PointData.Length = 52
-                        For i = 3 To 55
-                            .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Storage(i)
+                        For i = 4 To 55
+                            .X(i - 4) = (i - 3)
+                            .Y(i - 4) = Storage(i)
                         Next
                     End With
                 End With
@@ -424,9 +424,9 @@ Public Class frmHay
                     .Clear()
                     With .AddNewSeries
                         .PointData.Length = 52
-                        For i = 3 To 55
-                            .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Order(i)
+                        For i = 4 To 55
+                            .X(i - 4) = (i - 3)
+                            .Y(i - 4) = Order(i)
                         Next
                     End With
                 End With
@@ -438,9 +438,9 @@ Public Class frmHay
                     .Clear()
                     With .AddNewSeries
                         .PointData.Length = 52
-                        For i = 3 To 55
-                            .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Balance(i)
+                        For i = 4 To 55
+                            .X(i - 4) = (i - 3)
+                            .Y(i - 4) = Balance(i)
                         Next
                     End With
                 End With
@@ -452,9 +452,9 @@ Public Class frmHay
                     .Clear()
                     With .AddNewSeries
                         .PointData.Length = 52
-                        For i = 3 To 55
-                            .X(i - 3) = (i - 3)
-                            .Y(i - 3) = Demand(i)
+                        For i = 4 To 55
+                            .X(i - 4) = (i - 3)
+                            .Y(i - 4) = Demand(i)
                         Next
                     End With
                 End With

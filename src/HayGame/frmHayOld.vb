@@ -264,8 +264,8 @@ Public Class frmHayOld
                 ' week 14.
                 Storage(Week) = Storage(Week - 1) + Transport(Week - WeekDelayTransport) - Demand(Week)
             Else
-                ' Reached only when WeekDelayTransport is larger than Week.
-                Storage(Week) = 0
+                ' Reached only when WeekDelayTransport is larger than Week: nothing arrives.
+                Storage(Week) = Storage(Week - 1) - Demand(Week)
             End If
 
             ' Determine balance
@@ -354,9 +354,9 @@ Public Class frmHayOld
             ser = serCol.AddNewSeries()
 
             ser.PointData.Length = 52
-            For i = 3 To 52 + 3
-                ser.X(i - 3) = i - 3
-                ser.Y(i - 3) = Storage(i - 3)
+            For i = 4 To 52 + 3
+                ser.X(i - 4) = i - 3
+                ser.Y(i - 4) = Storage(i)
             Next i
 
             serCol = objGraphForm.C1Chart2.ChartGroups(0).ChartData.SeriesList
@@ -364,9 +364,9 @@ Public Class frmHayOld
             ser = serCol.AddNewSeries
 
             ser.PointData.Length = 52
-            For i = 3 To 52 + 3
-                ser.X(i - 3) = i - 3
-                ser.Y(i - 3) = Order(i - 3)
+            For i = 4 To 52 + 3
+                ser.X(i - 4) = i - 3
+                ser.Y(i - 4) = Order(i)
             Next i
 
             serCol = objGraphForm.C1Chart3.ChartGroups(0).ChartData.SeriesList
@@ -374,9 +374,9 @@ Public Class frmHayOld
             ser = serCol.AddNewSeries
 
             ser.PointData.Length = 52
-            For i = 3 To 52 + 3
-                ser.X(i - 3) = i - 3
-                ser.Y(i - 3) = Balance(i - 3)
+            For i = 4 To 52 + 3
+                ser.X(i - 4) = i - 3
+                ser.Y(i - 4) = Balance(i)
             Next i
 
             serCol = objGraphForm.C1Chart4.ChartGroups(0).ChartData.SeriesList
@@ -384,9 +384,9 @@ Public Class frmHayOld
             ser = serCol.AddNewSeries()
 
             ser.PointData.Length = 52
-            For i = 3 To 52 + 3
-                ser.X(i - 3) = i - 3
-                ser.Y(i - 3) = Demand(i - 3)
+            For i = 4 To 52 + 3
+                ser.X(i - 4) = i - 3
+                ser.Y(i - 4) = Demand(i)
             Next i
 
             ' Balance(55) is the running cost after the last played week.

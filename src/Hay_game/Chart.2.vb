@@ -68,6 +68,7 @@ Public Class Chart
         Dim g As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
         Try
+            If formImage IsNot Nothing Then formImage.Dispose()
             formImage = New Bitmap(s.Width, s.Height, g)
             Dim mg As Graphics = Graphics.FromImage(formImage)
             Dim dc1 As IntPtr = g.GetHdc
@@ -85,10 +86,12 @@ Public Class Chart
             ' Each handle must be released before its Graphics can be used again.
             g.ReleaseHdc(dc1)
             mg.ReleaseHdc(dc2)
+            mg.Dispose()
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, _
             "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        g.Dispose()
     End Sub
 
     Private Sub btnSaveForm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveForm.Click

@@ -81,6 +81,7 @@ Public Class Chart
 
         Try
             ' Make the Bitmap object to hold the image.
+            If formImage IsNot Nothing Then formImage.Dispose()
             formImage = New Bitmap(wid1, hgt1, gr_dest)
 
             ' Make a Graphics object for the Bitmap.
@@ -108,10 +109,12 @@ Public Class Chart
             ' Release the device contexts.
             gr_dest.ReleaseHdc(dc_dest)
             gr_source.ReleaseHdc(dc_source)
+            gr_source.Dispose()
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString(), _
                 "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        gr_dest.Dispose()
     End Sub
 
     Private Declare Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, _

@@ -54,7 +54,7 @@ Public Class HayGame
     Private Shared Harvest(56) As Long
     Private Shared Demand(56) As Long
     Private Shared Order(56) As Long
-    Private Shared Balance(56) As Long
+    Private Shared Balance(56) As Double
     Private Shared TransportingTime As Long
     Private Shared HarvestingTime As Long
     Private Shared PositiveBalanceCost As Double
@@ -249,6 +249,9 @@ Public Class HayGame
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
+            ' The order is read before the week advances, so text that is not a number plays no week.
+            Dim Tons As Long = TextBox1.Text
+
             ' New game is unavailable while a game is in progress; it is enabled again at week 55.
             MenuItem4.Enabled = False
 
@@ -270,7 +273,7 @@ Public Class HayGame
             End If
 
             ' The quantity of hay ordered is the one written by the user in the TextBox "Order"
-            Order(Week) = TextBox1.Text
+            Order(Week) = Tons
 
             ' It is assumed that all the ordered hay is being harvested
             Harvest(Week) = Order(Week)
@@ -289,15 +292,14 @@ Public Class HayGame
                 ' as shortage below.
                 Storage(Week) = Storage(Week - 1) + Transport(Week - WeekDelayTransport) - Demand(Week)
             Else
-                Storage(Week) = 0
+                Storage(Week) = Storage(Week - 1) - Demand(Week)
             End If
 
             ' Calculate cost of this week, which is based on the cumulative total cost of last week
             If Storage(Week) > 0 Then
                 ' Carrying cost is calculated as cost/(ton.wk)
                 Label4.ForeColor = Color.Black
-                ' Balance is cumulative. Storage of 12 adds 12 * 0.5 = 6. Balance is Long, so the
-                ' Double sum is rounded to a whole number when stored.
+                ' Balance is cumulative. Storage of 12 adds 12 * 0.5 = 6.
                 Balance(Week) = Balance(Week - 1) + Math.Abs(Storage(Week)) * PositiveBalanceCost
             Else
                 ' Shortage cost is calculated as cost/(ton.wk)
@@ -381,9 +383,9 @@ Public Class HayGame
             With objForm.Chart1
                 ' Each chart gets one series of 52 points.
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For i = 3 To 55
+                For i = 4 To 55
 
-                    .Value(0, i - 3) = Storage(i - 3)
+                    .Value(0, i - 4) = Storage(i)
 
                 Next
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
@@ -391,9 +393,9 @@ Public Class HayGame
 
             With objForm.Chart2
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For i = 3 To 55
+                For i = 4 To 55
 
-                    .Value(0, i - 3) = Order(i - 3)
+                    .Value(0, i - 4) = Order(i)
 
                 Next
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
@@ -401,9 +403,9 @@ Public Class HayGame
 
             With objForm.Chart3
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For i = 3 To 55
+                For i = 4 To 55
 
-                    .Value(0, i - 3) = Balance(i - 3)
+                    .Value(0, i - 4) = Balance(i)
 
                 Next
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)

@@ -13,7 +13,7 @@ Public Class HayGame
     'Use objRandom.Next(Low, High) to generate an integer between Low and High
 
     'Data holding arrays
-    Private Shared Storage(56), Transport(56), Harvest(56), Demand(56), Order(56), Balance(56) As Long
+    Private Shared Storage(56), Transport(56), Harvest(56), Demand(56), Order(56) As Long, Balance(56) As Double
 
     'Tracking variables
     Private Shared TransportingTime, HarvestingTime, Week As Long
@@ -133,6 +133,8 @@ Public Class HayGame
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
+            ' The order is read before the week advances, so text that is not a number plays no week.
+            Dim Tons As Long = TextBox1.Text
             ' New stays disabled during play and is re-enabled only when the year ends.
             MenuItem4.Enabled = False : Week += 1
             ' Demand stays at 4 through Week 7, the first four turns. From Week 8 it becomes 8, or
@@ -147,7 +149,7 @@ Public Class HayGame
                 Demand(Week) = 4
             End If
             ' An order enters harvest in the week it is placed.
-            Order(Week) = TextBox1.Text : Harvest(Week) = Order(Week)
+            Order(Week) = Tons : Harvest(Week) = Order(Week)
             ' With both delays at 2, an order placed at Week 10 moves to transport at Week 12 and
             ' reaches storage at Week 14.
             If Week - WeekDelayHarvest >= 0 Then
@@ -160,14 +162,13 @@ Public Class HayGame
                 ' must make up.
                 Storage(Week) = Storage(Week - 1) + Transport(Week - WeekDelayTransport) - Demand(Week)
             Else
-                Storage(Week) = 0
+                Storage(Week) = Storage(Week - 1) - Demand(Week)
             End If
             ' Zero storage takes the shortfall branch but adds no cost, since Abs(0) is 0.
             ' Example: storage 12 adds 6, and storage -3 adds 3.
             If Storage(Week) > 0 Then
                 Label4.ForeColor = Color.Black
-                ' Balance is Long, so a half-dollar cost is rounded on assignment. 5 * 0.5 = 2.5
-                ' is stored as 2, because it rounds to even.
+                ' Balance is Double, so a half-dollar cost such as 5 * 0.5 = 2.5 is kept as it is.
                 Balance(Week) = Balance(Week - 1) + Abs(Storage(Week)) * PositiveBalanceCost
             Else
                 Label4.ForeColor = Color.Red
@@ -219,23 +220,23 @@ Public Class HayGame
         Try
             With f.Chart1
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For i = 3 To 55
-                    ' Chart points are read from index i - 3.
-                    .Value(0, i - 3) = Storage(i - 3)
+                For i = 4 To 55
+                    ' Point i - 4 is played week i - 3.
+                    .Value(0, i - 4) = Storage(i)
                 Next i
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
             End With
             With f.Chart2
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For i = 3 To 55
-                    .Value(0, i - 3) = Order(i - 3)
+                For i = 4 To 55
+                    .Value(0, i - 4) = Order(i)
                 Next i
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
             End With
             With f.Chart3
                 .OpenData(SoftwareFX.ChartFX.Lite.COD.Values, 1, 52)
-                For i = 3 To 55
-                    .Value(0, i - 3) = Balance(i - 3)
+                For i = 4 To 55
+                    .Value(0, i - 4) = Balance(i)
                 Next i
                 .CloseData(SoftwareFX.ChartFX.Lite.COD.Values)
             End With
