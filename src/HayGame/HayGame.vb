@@ -31,7 +31,7 @@ Public Class HayGame
         Return objRandom.Next(Low, High + 1)
     End Function
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HayGame_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NewGame()
     End Sub
 

@@ -20,7 +20,7 @@ Public Class frmAbout
 
 #End Region
 
-    Private Sub frmAbout2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         KryptonLabel3.Text = String.Format(KryptonLabel3.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build, My.Application.Info.Version.Revision)
         KryptonLabel4.Text = My.Application.Info.Copyright

@@ -172,14 +172,14 @@ Public Class frmGraph
         End Try
     End Sub
     Private Sub KryptonButton1_Click(sender As Object, e As EventArgs) Handles KryptonButton1.Click
-        Dim MyDocuments As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/JALNOVIO/Hay Game Files/"
+        Dim SaveFolder As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "/JALNOVIO/Hay Game Files/"
 
         ' CreateDirectory also creates any missing parent folders.
-        If My.Computer.FileSystem.DirectoryExists(MyDocuments) = False Then
-            My.Computer.FileSystem.CreateDirectory(MyDocuments)
+        If My.Computer.FileSystem.DirectoryExists(SaveFolder) = False Then
+            My.Computer.FileSystem.CreateDirectory(SaveFolder)
         End If
 
-        Dim file = MyDocuments & "Graph 0.png"
+        Dim file = SaveFolder & "Graph 0.png"
         Dim count = 0
 
         Try
@@ -207,7 +207,7 @@ Public Class frmGraph
             ' Picks the first unused name: Graph 0.png, Graph 1.png and so on.
             While System.IO.File.Exists(file) = True
                 count += 1
-                file = MyDocuments & "Graph " & Convert.ToString(count).Trim() & ".png"
+                file = SaveFolder & "Graph " & Convert.ToString(count).Trim() & ".png"
             End While
 
             ' Make the date invisible. 
@@ -226,7 +226,7 @@ Public Class frmGraph
             bm.Dispose()
 
             MessageBox.Show("File was saved!" & System.Environment.NewLine & System.Environment.NewLine & "* " & file, "Hay Game", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Desktop.Open(MyDocuments)
+            Desktop.Open(SaveFolder)
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString(), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally

@@ -203,11 +203,11 @@ Public Class frmHay
         webup.installit = False                                     'do you want to unzip the setup file? 
         webup.runfilename = "hg_setup.exe"                          'setup file to run within the zip file 
         If webup.CheckUpdate = True Then
-            Dim xx As String = String.Empty
+            Dim UpdateMessage As String = String.Empty
             If webup.webmessage.Length > 0 Then
-                xx = Environment.NewLine & Environment.NewLine & webup.webmessage
+                UpdateMessage = Environment.NewLine & Environment.NewLine & webup.webmessage
             End If
-            MessageBox.Show("A newer version is available for download in File/About/Update" & xx, "Update Hay Game", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("A newer version is available for download in File/About/Update" & UpdateMessage, "Update Hay Game", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         webup = Nothing
 

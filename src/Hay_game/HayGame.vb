@@ -40,7 +40,7 @@ Public Class HayGame
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HayGame_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NewGame()
     End Sub
 
