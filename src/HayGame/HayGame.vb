@@ -261,9 +261,8 @@ Public Class HayGame
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Try
             If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game.pdf") Then
-                Dim Proc As System.Diagnostics.Process
                 ' Process.Start with a document path opens it in the program associated with .pdf.
-                Proc = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game.pdf")
+                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game.pdf")
             End If
 
         Catch ex As Exception
@@ -330,8 +329,7 @@ Public Class HayGame
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Try
             If System.IO.File.Exists(My.Application.Info.DirectoryPath & "/Hay game insights.pdf") Then
-                Dim Proc As System.Diagnostics.Process
-                Proc = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
+                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
             End If
 
         Catch ex As Exception

@@ -38,7 +38,6 @@ Public Class frmGraphOld
         Dim win_gr As Graphics
         Dim bm_dest As Bitmap
         Dim dest_dc As IntPtr
-        Dim frm_hdc As IntPtr
         Dim win_hdc As IntPtr
         Dim wid, hgt As Integer
 

@@ -233,7 +233,7 @@ Public Class frmHayOld
             Week = (Week + 1)
 
             'Demand changes after the opening weeks
-            If Week >= 6 + 2 Then
+            If Week >= 8 Then
                 If RandomDemand Then
                     Demand(Week) = GetRandomNumber(1, 10)
                 Else
@@ -283,7 +283,7 @@ Public Class frmHayOld
             Call UpdateDisplay()
 
             ' Week 55 is displayed week 52, so the year ends after exactly 52 orders.
-            If Week >= 54 + 1 Then
+            If Week >= 55 Then
                 MessageBox.Show("You have reached the end of the year. Congratulations!", "End", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Button1.Enabled = False
                 MenuItem5.Enabled = True
@@ -322,7 +322,7 @@ Public Class frmHayOld
 
         Try
             If File.Exists(My.Application.Info.DirectoryPath & "/Hay game.pdf") Then
-                Dim FileToOpen As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game.pdf")
+                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game.pdf")
             End If
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -410,7 +410,7 @@ Public Class frmHayOld
         'Show the insights PDF about how to play
         Try
             If File.Exists(My.Application.Info.DirectoryPath & "/Hay game insights.pdf") Then
-                Dim FileToOpen As System.Diagnostics.Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
+                System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "/Hay game insights.pdf")
             End If
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -137,7 +137,7 @@ Public Class Chart
             Dim i As Long = 0
             ' Picks the first unused name: "Graph 0.jpeg", then "Graph 1.jpeg", and so on.
             While FInfoG.Exists
-                i += CLng(1)
+                i += 1
                 GraphFile = Application.StartupPath & "/Graph " & Convert.ToString(i).Trim & ".jpeg"
                 FInfoG = New System.IO.FileInfo(GraphFile)
             End While

@@ -197,7 +197,7 @@ Public Class HayGame
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Try
-            Dim BrowsePDF As System.Diagnostics.Process = System.Diagnostics.Process.Start(Application.StartupPath & "/Hay game.pdf")
+            System.Diagnostics.Process.Start(Application.StartupPath & "/Hay game.pdf")
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -250,7 +250,7 @@ Public Class HayGame
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Try
-            Dim BrowsePDF As System.Diagnostics.Process = System.Diagnostics.Process.Start(Application.StartupPath & "/Hay game insights.pdf")
+            System.Diagnostics.Process.Start(Application.StartupPath & "/Hay game insights.pdf")
         Catch ex As Exception
             MessageBox.Show("Exception occurred: " & ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
